@@ -10,7 +10,12 @@ Imports System.Reflection
 ''' </summary>
 Friend Module Driver
 
-    Friend ReadOnly StandIn As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SNS-HDR.exe")
+    ''' <summary>A copy of the stand-in tool, built beside the tests, in a folder whose name holds a space.</summary>
+    Friend Function CopyOfTheTool() As String
+        Dim tool As String = Path.Combine(TempFolder("tool dir"), "SNS-HDR.exe")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SNS-HDR.exe"), tool)
+        Return tool
+    End Function
 
     Friend Function TempFolder(Optional ByVal name As String = "") As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "sns-gui-tests", Guid.NewGuid().ToString("N"), name)

@@ -18,8 +18,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub LocatingTheToolShowsItsVersionAndKeepsItsPath()
-        Dim tool As String = Path.Combine(TempFolder("tool dir"), "SNS-HDR.exe")
-        File.Copy(StandIn, tool)
+        Dim tool As String = CopyOfTheTool()
         Dim f As Głowna = StartFresh()
         Pick(f.OpenHDR, tool)
         Assert.Equal("SNS-HDR v. 1.0.0.0", f.ToolStripStatusLabel1.Text)
@@ -44,8 +43,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub ProcessRunsTheToolWithTheSwitchesAndQuotedPaths()
-        Dim tool As String = Path.Combine(TempFolder("tool dir"), "SNS-HDR.exe")
-        File.Copy(StandIn, tool)
+        Dim tool As String = CopyOfTheTool()
         Dim images As String() = MakeFiles(TempFolder(), "a b.jpg", "c.jpg")
         Dim f As Głowna = StartFresh()
         Pick(f.OpenHDR, tool)
