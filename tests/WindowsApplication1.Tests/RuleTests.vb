@@ -12,8 +12,9 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub ReadSettingsFallsBackToTheProgramsFolderWhenTheSavedToolIsGone()
-        ' The test host's folder holds no tool either, so "Select file(s)" stays disabled.
+    Public Sub ReadSettingsPassesOverASavedToolThatIsGone()
+        ' The fallback, the program's folder, is the test host's here and holds no tool, so
+        ' "Select file(s)" stays disabled.
         Dim f As Głowna = StartFresh(Config("""" & Path.Combine(TempFolder(), "SNS-HDR.exe") & """", "1"))
         Assert.False(f.Button1.Enabled)
         Assert.Equal("---", f.ToolTip1.GetToolTip(f.Button4))
@@ -22,7 +23,7 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub DropsKeepSupportedExtensionsAndNumberAcrossFolders()
+    Public Sub DropsKeepSupportedExtensionsAndNumberAcrossTheDroppedItems()
         Dim first As String = TempFolder()
         Dim second As String = TempFolder()
         Dim files As String() = MakeFiles(first, "X.JPEG", "b.cr2x")
