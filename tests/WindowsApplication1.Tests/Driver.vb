@@ -41,8 +41,8 @@ Friend Module Driver
         Dim data As String = TempFolder()
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", data)
         If config IsNot Nothing Then
-            Directory.CreateDirectory(Path.Combine(data, "SNS-HDR Lite GUI"))
-            File.WriteAllText(Path.Combine(data, "SNS-HDR Lite GUI", "config.xml"), config)
+            Directory.CreateDirectory(Path.GetDirectoryName(SettingsFile()))
+            File.WriteAllText(SettingsFile(), config)
         End If
         Return Start()
     End Function

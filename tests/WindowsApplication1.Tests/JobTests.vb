@@ -54,8 +54,7 @@ Public Class JobTests
         f.Presets.Text = "Night"
         f.Button2.PerformClick()
         Dim log As String = Path.ChangeExtension(tool, "log")
-        Dim waited As New Stopwatch()
-        waited.Start()
+        Dim waited As Stopwatch = Stopwatch.StartNew()
         Do Until File.Exists(log) OrElse waited.Elapsed.TotalSeconds > 30
             Threading.Thread.Sleep(100)
         Loop
