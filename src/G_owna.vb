@@ -491,7 +491,7 @@ Public Class Głowna
         sExt = GetFileName(FilePath).ToLower
         ' The last three characters are tested first. Four-letter extensions such as jpeg, jfif
         ' and tiff are tried only when those fail, and other files are skipped silently.
-        sExt = sExt.Substring(sExt.Length - 3, 3)
+        sExt = Strings.Right(sExt, 3)
 
         Select Case sExt
             Case "jpg", "jpe", "png", "tif", "exr", "hdr", "arw", "cf2", "cr2", "crw", "dng", "erf", "fff", "mef", "mrw", "nef", "orf", "pef", "raf", "raw", "rw2", "sr2", "srw", "x3f"
@@ -500,7 +500,7 @@ Public Class Głowna
                 nazwy = nazwy & Chr(34) & FilePath & Chr(34) & " "
             Case Else
                 sExt = GetFileName(FilePath).ToLower
-                sExt = sExt.Substring(sExt.Length - 4, 4)
+                sExt = Strings.Right(sExt, 4)
                 Select Case sExt
                     Case "jpeg", "jfif", "tiff"
                         newItem.SubItems.Add(GetFileName(FilePath))

@@ -65,10 +65,12 @@ Public Class JobTests
     <Fact>
     Public Sub DroppingAFolderListsItsImagesBeforeThoseOfItsSubfolders()
         Dim folder As String = TempFolder()
-        Dim files As String() = MakeFiles(folder, "b.jpg", "notes.txt", Path.Combine("a_sub", "c.tiff"))
+        Dim files As String() = MakeFiles(folder, "b.jpg", "notes.txt", "ab", Path.Combine("a_sub", "c.tiff"))
         Dim f As Głowna = StartFresh()
-        Drop(f, folder)
-        Assert.Equal({"1 " & files(0), "2 " & files(2)}, Rows(f))
+        ' GetFileName splits on "\" alone, so a short name such as "ab" reaches the extension test
+        ' only in a Windows path; it is skipped like any other unsupported file.
+        Drop(f, folder, files(2).Replace("/", "\"))
+        Assert.Equal({"1 " & files(0), "2 " & files(3)}, Rows(f))
         Assert.True(f.Button2.Enabled)
         f.Close()
     End Sub
