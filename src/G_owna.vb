@@ -108,7 +108,11 @@ Public Class Głowna
         ' The DataSet infers one table from the children of the Opcje root, with one column per
         ' element written by save_settings. Row 0 holds the settings, so the element names on both
         ' sides must match.
-        conf_l.ReadXml(reader)
+        Try
+            conf_l.ReadXml(reader)
+        Finally
+            reader.Close()
+        End Try
         Dim d As DataView
         d = New DataView(conf_l.Tables(0))
 
@@ -187,7 +191,6 @@ Public Class Głowna
             ToolTip1.SetToolTip(Button4, ex)
             ToolStripStatusLabel1.Text = "SNS-HDR v. " & myFileVersionInfo.FileVersion
         End If
-        reader.Close()
 
     End Sub
 
