@@ -22,15 +22,12 @@ Public Class Głowna
     Private Function GetFileName(ByVal PathString As String) As String
         Dim i, ff As Integer
         ff = 0
-        Dim FileName As String
         For i = 0 To PathString.Length - 1
             If PathString.Substring(i, 1) = "\" Then
                 ff = i + 1
             End If
         Next
-        FileName = PathString.Substring(ff)
-
-        Return FileName
+        Return PathString.Substring(ff)
     End Function
 
     ''' <summary>
@@ -90,12 +87,11 @@ Public Class Głowna
             If File.Exists(Application.StartupPath.ToString & "\" & "SNS-HDR.exe") Then
                 ToolTip1.SetToolTip(Button4, Application.StartupPath.ToString & "\" & "SNS-HDR.exe")
                 exe = Chr(34) & Application.StartupPath.ToString & "\" & "SNS-HDR.exe" & Chr(34)
-                Dim verString As String = exe
-                Dim verString1 As String = verString.Substring(1, verString.Length - 2)
+                Dim exePath As String = exe.Substring(1, exe.Length - 2)
 
                 Dim myFileVersionInfo As FileVersionInfo = _
-                    FileVersionInfo.GetVersionInfo(verString1)
-                ToolTip1.SetToolTip(Button4, verString1)
+                    FileVersionInfo.GetVersionInfo(exePath)
+                ToolTip1.SetToolTip(Button4, exePath)
                 ToolStripStatusLabel1.Text = "SNS-HDR v. " & myFileVersionInfo.FileVersion
                 Button1.Enabled = True
             Else
@@ -290,11 +286,9 @@ Public Class Głowna
         Out.Text = "JPEG"
         OpenFile.Filter = "Image files|*.jpg; *.jpeg; *.jpe; *.jfif; *.png; *.tif; *.tiff; *.exr; *.hdr; *.arw; *.cf2; *.cr2; *.crw; *.dng; *.erf; *.fff; *.mef; *.mrw; *.nef; *.orf; *.pef; *.raf; *.raw; *.rw2; *.sr2; *.srw; *.x3f" 'Filter
         Lista.GridLines = True
-        Dim a As String
         ' This is a relative path, so it is checked against the current directory, not the
         ' application folder.
-        a = File.Exists("SNS-HDR.exe")
-        If a = False Then
+        If File.Exists("SNS-HDR.exe") = False Then
             Button1.Enabled = False
         Else
             ToolTip1.SetToolTip(Button4, Application.StartupPath.ToString & "\" & "SNS-HDR.exe")
@@ -364,12 +358,11 @@ Public Class Głowna
         ' command line.
         exe = Chr(34) & OpenHDR.FileName & Chr(34)
         If exe.Length > 0 Then
-            Dim verString As String = exe
-            Dim verString1 As String = verString.Substring(1, verString.Length - 2)
+            Dim exePath As String = exe.Substring(1, exe.Length - 2)
 
             Dim myFileVersionInfo As FileVersionInfo = _
-                FileVersionInfo.GetVersionInfo(verString1)
-            ToolTip1.SetToolTip(Button4, verString1)
+                FileVersionInfo.GetVersionInfo(exePath)
+            ToolTip1.SetToolTip(Button4, exePath)
             ToolStripStatusLabel1.Text = "SNS-HDR v. " & myFileVersionInfo.FileVersion
         End If
         Button1.Enabled = True
