@@ -20,14 +20,14 @@ Public Class Głowna
     ''' one ending in a backslash gives an empty string.
     ''' </summary>
     Private Function GetFileName(ByVal PathString As String) As String
-        Dim i, ff As Integer
-        ff = 0
+        Dim i, nameStart As Integer
+        nameStart = 0
         For i = 0 To PathString.Length - 1
             If PathString.Substring(i, 1) = "\" Then
-                ff = i + 1
+                nameStart = i + 1
             End If
         Next
-        Return PathString.Substring(ff)
+        Return PathString.Substring(nameStart)
     End Function
 
     ''' <summary>
