@@ -84,9 +84,9 @@ Public Class Głowna
             reader = XmlReader.Create(conf, New XmlReaderSettings())
 
         Else
-            If File.Exists(Application.StartupPath.ToString & "\" & "SNS-HDR.exe") Then
-                ToolTip1.SetToolTip(Button4, Application.StartupPath.ToString & "\" & "SNS-HDR.exe")
-                exe = Chr(34) & Application.StartupPath.ToString & "\" & "SNS-HDR.exe" & Chr(34)
+            If File.Exists(Application.StartupPath & "\" & "SNS-HDR.exe") Then
+                ToolTip1.SetToolTip(Button4, Application.StartupPath & "\" & "SNS-HDR.exe")
+                exe = Chr(34) & Application.StartupPath & "\" & "SNS-HDR.exe" & Chr(34)
                 Dim exePath As String = exe.Substring(1, exe.Length - 2)
 
                 Dim myFileVersionInfo As FileVersionInfo = _
@@ -121,18 +121,18 @@ Public Class Głowna
                 exe = d(0)("EXE")
                 ToolTip1.SetToolTip(Button4, exe)
                 Button1.Enabled = True
-            ElseIf File.Exists(Application.StartupPath.ToString & "\" & "SNS-HDR.exe") Then
-                ToolTip1.SetToolTip(Button4, Application.StartupPath.ToString & "\" & "SNS-HDR.exe")
-                exe = Chr(34) & Application.StartupPath.ToString & "\" & "SNS-HDR.exe" & Chr(34)
+            ElseIf File.Exists(Application.StartupPath & "\" & "SNS-HDR.exe") Then
+                ToolTip1.SetToolTip(Button4, Application.StartupPath & "\" & "SNS-HDR.exe")
+                exe = Chr(34) & Application.StartupPath & "\" & "SNS-HDR.exe" & Chr(34)
                 Button1.Enabled = True
             Else
                 ToolTip1.SetToolTip(Button4, "---")
                 Button1.Enabled = False
             End If
         Else
-            If File.Exists(Application.StartupPath.ToString & "\" & "SNS-HDR.exe") Then
-                ToolTip1.SetToolTip(Button4, Application.StartupPath.ToString & "\" & "SNS-HDR.exe")
-                exe = Chr(34) & Application.StartupPath.ToString & "\" & "SNS-HDR.exe" & Chr(34)
+            If File.Exists(Application.StartupPath & "\" & "SNS-HDR.exe") Then
+                ToolTip1.SetToolTip(Button4, Application.StartupPath & "\" & "SNS-HDR.exe")
+                exe = Chr(34) & Application.StartupPath & "\" & "SNS-HDR.exe" & Chr(34)
                 Button1.Enabled = True
             Else
                 ToolTip1.SetToolTip(Button4, "---")
@@ -291,7 +291,7 @@ Public Class Głowna
         If File.Exists("SNS-HDR.exe") = False Then
             Button1.Enabled = False
         Else
-            ToolTip1.SetToolTip(Button4, Application.StartupPath.ToString & "\" & "SNS-HDR.exe")
+            ToolTip1.SetToolTip(Button4, Application.StartupPath & "\" & "SNS-HDR.exe")
         End If
         conf = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\SNS-HDR Lite GUI\config.xml"
         ' The folder must exist before the form closes, because save_settings creates config.xml
@@ -340,7 +340,7 @@ Public Class Głowna
         If Len(exe) > 0 Then
             cmd = exe & " " & opcje & " " & nazwy
         Else
-            cmd = Chr(34) & Application.StartupPath.ToString & "\" & "SNS-HDR.exe" & Chr(34) & opcje & " " & nazwy
+            cmd = Chr(34) & Application.StartupPath & "\" & "SNS-HDR.exe" & Chr(34) & opcje & " " & nazwy
         End If
 
         ' Shell returns as soon as the tool starts, so several runs can be launched one after
