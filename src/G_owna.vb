@@ -5,7 +5,6 @@ Imports System.Data
 Imports System.Xml.XPath
 Imports VB = Microsoft.VisualBasic
 Imports System.Environment
-Imports WindowsApplication1.Głowna
 
 
 Public Class Głowna
